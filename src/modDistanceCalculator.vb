@@ -119,7 +119,7 @@ Module modDistanceCalculator
     End Function
 
     Friend Function IsValidLocator(strLocator As String) As Boolean
-        IsValidLocator = ((strLocator Like "[A-R,a-r][A-R,a-r]##") Or (strLocator Like "[A-R,a-r][A-R,a-r]##[A-R,a-x][A-R,a-x]"))
+        IsValidLocator = ((strLocator Like "[A-Ra-r][A-Ra-r]##") Or (strLocator Like "[A-Ra-r][A-Ra-r]##[A-Ra-x][A-Ra-x]"))
     End Function
 
     Friend Function LatLongToLocator(dblLat As Double, dblLng As Double, ByRef strLocator As String, Optional ByRef ErrMsg As String = "") As Boolean
