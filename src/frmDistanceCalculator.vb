@@ -426,8 +426,8 @@ Public Class frmDistanceCalculator
 
         'Read D-M-S values, assign to Location variable, compute Degrees value
         If (Me.btnEndingNS.Text = "North") Then
-            ' D carries the sign, and M and S stay non-negative. CInt rounds the Val result to a
-            ' whole number, although this box accepts digits only.
+            ' D, M and S all carry the caption's sign, so 0 degrees keeps South. CInt rounds the
+            ' Val result to a whole number, although this box accepts digits only.
             EndingLocation.LatitudeDMS.D = CInt(Val(txtEndingLatitude_Deg.Text))
         Else
             EndingLocation.LatitudeDMS.D = CInt(-1 * Val(txtEndingLatitude_Deg.Text))
@@ -435,6 +435,7 @@ Public Class frmDistanceCalculator
         EndingLocation.LatitudeDMS.M = CInt(Val(txtEndingLatitude_Min.Text))
         ' Seconds are read as a Double, since the seconds box accepts a decimal point.
         EndingLocation.LatitudeDMS.S = Val(txtEndingLatitude_Sec.Text)
+        If (Me.btnEndingNS.Text <> "North") Then EndingLocation.LatitudeDMS.M *= -1 : EndingLocation.LatitudeDMS.S *= -1
         EndingLocation.UpdateFromDMS()
 
         'Display Degrees &  Maidenhead Locator values
@@ -469,6 +470,7 @@ Public Class frmDistanceCalculator
         End If
         EndingLocation.LatitudeDMS.M = CInt(Val(txtEndingLatitude_Min.Text))
         EndingLocation.LatitudeDMS.S = Val(txtEndingLatitude_Sec.Text)
+        If (Me.btnEndingNS.Text <> "North") Then EndingLocation.LatitudeDMS.M *= -1 : EndingLocation.LatitudeDMS.S *= -1
         EndingLocation.UpdateFromDMS()
 
         'Display Degrees &  Maidenhead Locator values
@@ -502,6 +504,7 @@ Public Class frmDistanceCalculator
         End If
         EndingLocation.LatitudeDMS.M = CInt(Val(txtEndingLatitude_Min.Text))
         EndingLocation.LatitudeDMS.S = Val(txtEndingLatitude_Sec.Text)
+        If (Me.btnEndingNS.Text <> "North") Then EndingLocation.LatitudeDMS.M *= -1 : EndingLocation.LatitudeDMS.S *= -1
         EndingLocation.UpdateFromDMS()
 
         'Display Degrees &  Maidenhead Locator values
@@ -567,6 +570,7 @@ Public Class frmDistanceCalculator
         End If
         EndingLocation.LongitudeDMS.M = CInt(Val(txtEndingLongitude_Min.Text))
         EndingLocation.LongitudeDMS.S = Val(txtEndingLongitude_Sec.Text)
+        If (Me.btnEndingEW.Text <> "East") Then EndingLocation.LongitudeDMS.M *= -1 : EndingLocation.LongitudeDMS.S *= -1
         EndingLocation.UpdateFromDMS()
 
         'Display Degrees &  Maidenhead Locator values
@@ -599,6 +603,7 @@ Public Class frmDistanceCalculator
         End If
         EndingLocation.LongitudeDMS.M = CInt(Val(txtEndingLongitude_Min.Text))
         EndingLocation.LongitudeDMS.S = Val(txtEndingLongitude_Sec.Text)
+        If (Me.btnEndingEW.Text <> "East") Then EndingLocation.LongitudeDMS.M *= -1 : EndingLocation.LongitudeDMS.S *= -1
         EndingLocation.UpdateFromDMS()
 
         'Display Degrees &  Maidenhead Locator values
@@ -631,6 +636,7 @@ Public Class frmDistanceCalculator
         End If
         EndingLocation.LongitudeDMS.M = CInt(Val(txtEndingLongitude_Min.Text))
         EndingLocation.LongitudeDMS.S = Val(txtEndingLongitude_Sec.Text)
+        If (Me.btnEndingEW.Text <> "East") Then EndingLocation.LongitudeDMS.M *= -1 : EndingLocation.LongitudeDMS.S *= -1
         EndingLocation.UpdateFromDMS()
 
         'Display Degrees &  Maidenhead Locator values
@@ -774,6 +780,7 @@ Public Class frmDistanceCalculator
         End If
         StartingLocation.LatitudeDMS.M = CInt(Val(txtStartingLatitude_Min.Text))
         StartingLocation.LatitudeDMS.S = Val(txtStartingLatitude_Sec.Text)
+        If (Me.btnStartingNS.Text <> "North") Then StartingLocation.LatitudeDMS.M *= -1 : StartingLocation.LatitudeDMS.S *= -1
         StartingLocation.UpdateFromDMS()
 
         'Display Degrees &  Maidenhead Locator values
@@ -806,6 +813,7 @@ Public Class frmDistanceCalculator
         End If
         StartingLocation.LatitudeDMS.M = CInt(Val(txtStartingLatitude_Min.Text))
         StartingLocation.LatitudeDMS.S = Val(txtStartingLatitude_Sec.Text)
+        If (Me.btnStartingNS.Text <> "North") Then StartingLocation.LatitudeDMS.M *= -1 : StartingLocation.LatitudeDMS.S *= -1
         StartingLocation.UpdateFromDMS()
 
         'Display Degrees &  Maidenhead Locator values
@@ -838,6 +846,7 @@ Public Class frmDistanceCalculator
         End If
         StartingLocation.LatitudeDMS.M = CInt(Val(txtStartingLatitude_Min.Text))
         StartingLocation.LatitudeDMS.S = Val(txtStartingLatitude_Sec.Text)
+        If (Me.btnStartingNS.Text <> "North") Then StartingLocation.LatitudeDMS.M *= -1 : StartingLocation.LatitudeDMS.S *= -1
         StartingLocation.UpdateFromDMS()
 
         'Display Degrees &  Maidenhead Locator values
@@ -919,6 +928,7 @@ Public Class frmDistanceCalculator
         End If
         StartingLocation.LongitudeDMS.M = CInt(Val(txtStartingLongitude_Min.Text))
         StartingLocation.LongitudeDMS.S = Val(txtStartingLongitude_Sec.Text)
+        If (Me.btnStartingEW.Text <> "East") Then StartingLocation.LongitudeDMS.M *= -1 : StartingLocation.LongitudeDMS.S *= -1
         StartingLocation.UpdateFromDMS()
 
         'Display Degrees &  Maidenhead Locator values
@@ -951,6 +961,7 @@ Public Class frmDistanceCalculator
         End If
         StartingLocation.LongitudeDMS.M = CInt(Val(txtStartingLongitude_Min.Text))
         StartingLocation.LongitudeDMS.S = Val(txtStartingLongitude_Sec.Text)
+        If (Me.btnStartingEW.Text <> "East") Then StartingLocation.LongitudeDMS.M *= -1 : StartingLocation.LongitudeDMS.S *= -1
         StartingLocation.UpdateFromDMS()
 
         'Display Degrees &  Maidenhead Locator values
@@ -983,6 +994,7 @@ Public Class frmDistanceCalculator
         End If
         StartingLocation.LongitudeDMS.M = CInt(Val(txtStartingLongitude_Min.Text))
         StartingLocation.LongitudeDMS.S = Val(txtStartingLongitude_Sec.Text)
+        If (Me.btnStartingEW.Text <> "East") Then StartingLocation.LongitudeDMS.M *= -1 : StartingLocation.LongitudeDMS.S *= -1
         StartingLocation.UpdateFromDMS()
 
         'Display Degrees &  Maidenhead Locator values
@@ -1158,10 +1170,10 @@ Public Class frmDistanceCalculator
                                         "#0.0#####")
         ' The box shows the magnitude and the caption shows the hemisphere. "#0.0#####" keeps at
         ' least one and at most six decimals, so 45 shows "45.0" and -33.1234567 shows "33.123457"
-        ' with the caption set to South.
+        ' with the caption set to South. A value of 0 has no sign and leaves the caption as it is.
         If (EndingLocation.LatitudeDegrees < 0) Then
             btnEndingNS.Text = "South"
-        Else
+        ElseIf (EndingLocation.LatitudeDegrees > 0) Then
             btnEndingNS.Text = "North"
         End If
     End Sub
@@ -1174,7 +1186,7 @@ Public Class frmDistanceCalculator
                                         "#0.0#####")
         If (EndingLocation.LongitudeDegrees < 0) Then
             btnEndingEW.Text = "West"
-        Else
+        ElseIf (EndingLocation.LongitudeDegrees > 0) Then
             btnEndingEW.Text = "East"
         End If
     End Sub
@@ -1195,11 +1207,11 @@ Public Class frmDistanceCalculator
         ' Str reserves a leading space for the sign of a non-negative number, so degrees show as "
         ' 45". Val skips that space when the box is read back. Seconds always show two decimals,
         ' so 5.5 shows as "5.50".
-        txtEndingLatitude_Min.Text = Str(EndingLocation.LatitudeDMS.M)
-        txtEndingLatitude_Sec.Text = Format(EndingLocation.LatitudeDMS.S, "0.00")
-        If (EndingLocation.LatitudeDMS.D < 0) Then  'South
+        txtEndingLatitude_Min.Text = Str(Abs(EndingLocation.LatitudeDMS.M))
+        txtEndingLatitude_Sec.Text = Format(Abs(EndingLocation.LatitudeDMS.S), "0.00")
+        If (EndingLocation.LatitudeDegrees < 0) Then  'South
             btnEndingNS.Text = "South"
-        Else
+        ElseIf (EndingLocation.LatitudeDegrees > 0) Then
             btnEndingNS.Text = "North"
         End If
     End Sub
@@ -1209,11 +1221,11 @@ Public Class frmDistanceCalculator
         'Display ending longitude, in degrees-minutes-seconds
         '---------------------------------------------------------------------
         txtEndingLongitude_Deg.Text = Str(Abs(EndingLocation.LongitudeDMS.D))
-        txtEndingLongitude_Min.Text = Str(EndingLocation.LongitudeDMS.M)
-        txtEndingLongitude_Sec.Text = Format(EndingLocation.LongitudeDMS.S, "0.00")
-        If (EndingLocation.LongitudeDMS.D < 0) Then  'West
+        txtEndingLongitude_Min.Text = Str(Abs(EndingLocation.LongitudeDMS.M))
+        txtEndingLongitude_Sec.Text = Format(Abs(EndingLocation.LongitudeDMS.S), "0.00")
+        If (EndingLocation.LongitudeDegrees < 0) Then  'West
             Me.btnEndingEW.Text = "West"
-        Else
+        ElseIf (EndingLocation.LongitudeDegrees > 0) Then
             btnEndingEW.Text = "East"
         End If
     End Sub
@@ -1234,7 +1246,7 @@ Public Class frmDistanceCalculator
                                           "#0.0#####")
         If (StartingLocation.LatitudeDegrees < 0) Then
             btnStartingNS.Text = "South"
-        Else
+        ElseIf (StartingLocation.LatitudeDegrees > 0) Then
             btnStartingNS.Text = "North"
         End If
     End Sub
@@ -1247,7 +1259,7 @@ Public Class frmDistanceCalculator
                                           "#0.0#####")
         If (StartingLocation.LongitudeDegrees < 0) Then
             btnStartingEW.Text = "West"
-        Else
+        ElseIf (StartingLocation.LongitudeDegrees > 0) Then
             btnStartingEW.Text = "East"
         End If
     End Sub
@@ -1265,11 +1277,11 @@ Public Class frmDistanceCalculator
         'Display Starting latitude, in degrees-minutes-seconds
         '---------------------------------------------------------------------
         txtStartingLatitude_Deg.Text = Str(Abs(StartingLocation.LatitudeDMS.D))
-        txtStartingLatitude_Min.Text = Str(StartingLocation.LatitudeDMS.M)
-        txtStartingLatitude_Sec.Text = Format(StartingLocation.LatitudeDMS.S, "0.00")
-        If (StartingLocation.LatitudeDMS.D < 0) Then  'South
+        txtStartingLatitude_Min.Text = Str(Abs(StartingLocation.LatitudeDMS.M))
+        txtStartingLatitude_Sec.Text = Format(Abs(StartingLocation.LatitudeDMS.S), "0.00")
+        If (StartingLocation.LatitudeDegrees < 0) Then  'South
             btnStartingNS.Text = "South"
-        Else
+        ElseIf (StartingLocation.LatitudeDegrees > 0) Then
             btnStartingNS.Text = "North"
         End If
     End Sub
@@ -1279,11 +1291,11 @@ Public Class frmDistanceCalculator
         'Display Starting longitude, in degrees-minutes-seconds
         '---------------------------------------------------------------------
         txtStartingLongitude_Deg.Text = Str(Abs(StartingLocation.LongitudeDMS.D))
-        txtStartingLongitude_Min.Text = Str(StartingLocation.LongitudeDMS.M)
-        txtStartingLongitude_Sec.Text = Format(StartingLocation.LongitudeDMS.S, "0.00")
-        If (StartingLocation.LongitudeDMS.D < 0) Then  'West
+        txtStartingLongitude_Min.Text = Str(Abs(StartingLocation.LongitudeDMS.M))
+        txtStartingLongitude_Sec.Text = Format(Abs(StartingLocation.LongitudeDMS.S), "0.00")
+        If (StartingLocation.LongitudeDegrees < 0) Then  'West
             Me.btnStartingEW.Text = "West"
-        Else
+        ElseIf (StartingLocation.LongitudeDegrees > 0) Then
             btnStartingEW.Text = "East"
         End If
     End Sub

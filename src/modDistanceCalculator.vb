@@ -90,9 +90,10 @@ Module modDistanceCalculator
                 Then .S = 59.99
         End With
 
-        ' The sign is kept on the degrees only, and DMStoDeg reads it back from there.
+        ' The sign is kept on all three parts, so a value between -1 and 0 keeps it, and DMStoDeg
+        ' reads it back from any of them.
         If dblDegrees < 0 _
-            Then DegToDMS.D = -1 * DegToDMS.D
+            Then DegToDMS.D = -1 * DegToDMS.D : DegToDMS.M = -1 * DegToDMS.M : DegToDMS.S = -1 * DegToDMS.S
     End Function
 
     Friend Function DegToRad(dblDeg As Double) As Double
@@ -101,8 +102,8 @@ Module modDistanceCalculator
 
     Friend Function DMStoDeg(DMS As strucDMS) As Double
         Dim DegAbs As Integer = Abs(DMS.D)
-        Dim DecVal As Double = DegAbs + DMS.M / 60 + DMS.S / 3600
-        If DMS.D < 0 _
+        Dim DecVal As Double = DegAbs + Abs(DMS.M) / 60 + Abs(DMS.S) / 3600
+        If DMS.D < 0 Or DMS.M < 0 Or DMS.S < 0 _
             Then DecVal = -1 * DecVal
         DMStoDeg = DecVal
     End Function

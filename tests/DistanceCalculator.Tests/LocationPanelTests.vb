@@ -72,6 +72,47 @@ Public Class LocationPanelTests
     End Sub
 
     <Fact>
+    Public Sub HemisphereStaysForValuesUnderOneDegree()
+        Dim f = StartForm()
+        ' Decimal degrees, London West of Greenwich: the first key "0" and the rest keep West
+        Type(f.txtStartingLatitude, "51.5074")
+        Type(f.txtStartingLongitude, "0")
+        Type(f.txtStartingLongitude, "0.1278")
+        Assert.Equal("West", f.btnStartingEW.Text)
+        Assert.Equal("IO91wm", f.txtStartingLocator.Text)
+
+        ' The button moves the point East and back West, and a later key keeps West
+        f.btnStartingEW.PerformClick()
+        Assert.Equal("East", f.btnStartingEW.Text)
+        Assert.Equal("JO01bm", f.txtStartingLocator.Text)
+        f.btnStartingEW.PerformClick()
+        Assert.Equal("West", f.btnStartingEW.Text)
+        Type(f.txtStartingLongitude, "0.1278")
+        Assert.Equal("West", f.btnStartingEW.Text)
+        Assert.Equal("IO91wm", f.txtStartingLocator.Text)
+
+        ' Degrees-minutes-seconds with 0 whole degrees West
+        Type(f.txtEndingLatitude_Deg, "51")
+        Type(f.txtEndingLatitude_Min, "30")
+        Type(f.txtEndingLatitude_Sec, "26")
+        Type(f.txtEndingLongitude_Deg, "0")
+        Type(f.txtEndingLongitude_Min, "7")
+        Type(f.txtEndingLongitude_Sec, "39")
+        Assert.Equal("West", f.btnEndingEW.Text)
+        Assert.Equal("IO91wm", f.txtEndingLocator.Text)
+        Tick(f)
+        Assert.Equal("0.0", f.lblDistance_Short.Text)
+
+        ' South below one degree, kept when the other axis is typed in degrees-minutes-seconds
+        f.btnEndingNS.PerformClick()
+        Type(f.txtEndingLatitude, "0.5")
+        Type(f.txtEndingLongitude_Sec, "39")
+        Assert.Equal("South", f.btnEndingNS.Text)
+        Assert.Equal("II99wm", f.txtEndingLocator.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub ResultsShowOnlyWhileBothLocatorsAreValid()
         Dim f = StartForm()
         Type(f.txtStartingLocator, "IO91wm")

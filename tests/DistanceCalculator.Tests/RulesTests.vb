@@ -43,12 +43,13 @@ Public Class RulesTests
     End Sub
 
     <Fact>
-    Public Sub DegreesMinutesSecondsKeepTheSignOnTheDegrees()
+    Public Sub DegreesMinutesSecondsKeepTheSignOnEveryPart()
         Dim DMS = DegToDMS(-33.5125)
         Assert.Equal(-33, DMS.D)
-        Assert.Equal(30, DMS.M)
-        Assert.Equal(45, DMS.S, 6)
+        Assert.Equal(-30, DMS.M)
+        Assert.Equal(-45, DMS.S, 6)
         Assert.Equal(-33.5125, DMStoDeg(DMS), 9)
+        Assert.Equal(-0.5, DMStoDeg(DegToDMS(-0.5)), 9)
 
         DMS = DegToDMS(1 - 0.0000000000001)
         Assert.Equal(0, DMS.D)
