@@ -425,17 +425,14 @@ Public Class frmDistanceCalculator
         End If
 
         'Read D-M-S values, assign to Location variable, compute Degrees value
-        If (Me.btnEndingNS.Text = "North") Then
-            ' D, M and S all carry the caption's sign, so 0 degrees keeps South. CInt rounds the
-            ' Val result to a whole number, although this box accepts digits only.
-            EndingLocation.LatitudeDMS.D = CInt(Val(txtEndingLatitude_Deg.Text))
-        Else
-            EndingLocation.LatitudeDMS.D = CInt(-1 * Val(txtEndingLatitude_Deg.Text))
-        End If
+        ' D, M and S all carry the caption's sign, so 0 degrees keeps South. CInt rounds the
+        ' Val result to a whole number, although this box accepts digits only.
+        EndingLocation.LatitudeDMS.D = CInt(Val(txtEndingLatitude_Deg.Text))
         EndingLocation.LatitudeDMS.M = CInt(Val(txtEndingLatitude_Min.Text))
         ' Seconds are read as a Double, since the seconds box accepts a decimal point.
         EndingLocation.LatitudeDMS.S = Val(txtEndingLatitude_Sec.Text)
-        If (Me.btnEndingNS.Text <> "North") Then EndingLocation.LatitudeDMS.M *= -1 : EndingLocation.LatitudeDMS.S *= -1
+        If (Me.btnEndingNS.Text <> "North") _
+            Then EndingLocation.LatitudeDMS.D *= -1 : EndingLocation.LatitudeDMS.M *= -1 : EndingLocation.LatitudeDMS.S *= -1
         EndingLocation.UpdateFromDMS()
 
         'Display Degrees &  Maidenhead Locator values
@@ -463,14 +460,11 @@ Public Class frmDistanceCalculator
         End If
 
         'Read D-M-S values, assign to Location variable, compute Degrees value
-        If (Me.btnEndingNS.Text = "North") Then
-            EndingLocation.LatitudeDMS.D = CInt(Val(txtEndingLatitude_Deg.Text))
-        Else
-            EndingLocation.LatitudeDMS.D = CInt(-1 * Val(txtEndingLatitude_Deg.Text))
-        End If
+        EndingLocation.LatitudeDMS.D = CInt(Val(txtEndingLatitude_Deg.Text))
         EndingLocation.LatitudeDMS.M = CInt(Val(txtEndingLatitude_Min.Text))
         EndingLocation.LatitudeDMS.S = Val(txtEndingLatitude_Sec.Text)
-        If (Me.btnEndingNS.Text <> "North") Then EndingLocation.LatitudeDMS.M *= -1 : EndingLocation.LatitudeDMS.S *= -1
+        If (Me.btnEndingNS.Text <> "North") _
+            Then EndingLocation.LatitudeDMS.D *= -1 : EndingLocation.LatitudeDMS.M *= -1 : EndingLocation.LatitudeDMS.S *= -1
         EndingLocation.UpdateFromDMS()
 
         'Display Degrees &  Maidenhead Locator values
@@ -497,14 +491,11 @@ Public Class frmDistanceCalculator
         End If
 
         'Read D-M-S values, assign to Location variable, compute Degrees value
-        If (Me.btnEndingNS.Text = "North") Then
-            EndingLocation.LatitudeDMS.D = CInt(Val(txtEndingLatitude_Deg.Text))
-        Else
-            EndingLocation.LatitudeDMS.D = CInt(-1 * Val(txtEndingLatitude_Deg.Text))
-        End If
+        EndingLocation.LatitudeDMS.D = CInt(Val(txtEndingLatitude_Deg.Text))
         EndingLocation.LatitudeDMS.M = CInt(Val(txtEndingLatitude_Min.Text))
         EndingLocation.LatitudeDMS.S = Val(txtEndingLatitude_Sec.Text)
-        If (Me.btnEndingNS.Text <> "North") Then EndingLocation.LatitudeDMS.M *= -1 : EndingLocation.LatitudeDMS.S *= -1
+        If (Me.btnEndingNS.Text <> "North") _
+            Then EndingLocation.LatitudeDMS.D *= -1 : EndingLocation.LatitudeDMS.M *= -1 : EndingLocation.LatitudeDMS.S *= -1
         EndingLocation.UpdateFromDMS()
 
         'Display Degrees &  Maidenhead Locator values
@@ -563,14 +554,11 @@ Public Class frmDistanceCalculator
         End If
 
         'Read D-M-S values, assign to Location variable, compute Degrees value
-        If (Me.btnEndingEW.Text = "East") Then
-            EndingLocation.LongitudeDMS.D = CInt(Val(txtEndingLongitude_Deg.Text))
-        Else
-            EndingLocation.LongitudeDMS.D = CInt(-1 * Val(txtEndingLongitude_Deg.Text))
-        End If
+        EndingLocation.LongitudeDMS.D = CInt(Val(txtEndingLongitude_Deg.Text))
         EndingLocation.LongitudeDMS.M = CInt(Val(txtEndingLongitude_Min.Text))
         EndingLocation.LongitudeDMS.S = Val(txtEndingLongitude_Sec.Text)
-        If (Me.btnEndingEW.Text <> "East") Then EndingLocation.LongitudeDMS.M *= -1 : EndingLocation.LongitudeDMS.S *= -1
+        If (Me.btnEndingEW.Text <> "East") _
+            Then EndingLocation.LongitudeDMS.D *= -1 : EndingLocation.LongitudeDMS.M *= -1 : EndingLocation.LongitudeDMS.S *= -1
         EndingLocation.UpdateFromDMS()
 
         'Display Degrees &  Maidenhead Locator values
@@ -596,14 +584,11 @@ Public Class frmDistanceCalculator
         End If
 
         'Read D-M-S values, assign to Location variable, compute Degrees value
-        If (Me.btnEndingEW.Text = "East") Then
-            EndingLocation.LongitudeDMS.D = CInt(Val(txtEndingLongitude_Deg.Text))
-        Else
-            EndingLocation.LongitudeDMS.D = CInt(-1 * Val(txtEndingLongitude_Deg.Text))
-        End If
+        EndingLocation.LongitudeDMS.D = CInt(Val(txtEndingLongitude_Deg.Text))
         EndingLocation.LongitudeDMS.M = CInt(Val(txtEndingLongitude_Min.Text))
         EndingLocation.LongitudeDMS.S = Val(txtEndingLongitude_Sec.Text)
-        If (Me.btnEndingEW.Text <> "East") Then EndingLocation.LongitudeDMS.M *= -1 : EndingLocation.LongitudeDMS.S *= -1
+        If (Me.btnEndingEW.Text <> "East") _
+            Then EndingLocation.LongitudeDMS.D *= -1 : EndingLocation.LongitudeDMS.M *= -1 : EndingLocation.LongitudeDMS.S *= -1
         EndingLocation.UpdateFromDMS()
 
         'Display Degrees &  Maidenhead Locator values
@@ -629,14 +614,11 @@ Public Class frmDistanceCalculator
         End If
 
         'Read D-M-S values, assign to Location variable, compute Degrees value
-        If (Me.btnEndingEW.Text = "East") Then
-            EndingLocation.LongitudeDMS.D = CInt(Val(txtEndingLongitude_Deg.Text))
-        Else
-            EndingLocation.LongitudeDMS.D = CInt(-1 * Val(txtEndingLongitude_Deg.Text))
-        End If
+        EndingLocation.LongitudeDMS.D = CInt(Val(txtEndingLongitude_Deg.Text))
         EndingLocation.LongitudeDMS.M = CInt(Val(txtEndingLongitude_Min.Text))
         EndingLocation.LongitudeDMS.S = Val(txtEndingLongitude_Sec.Text)
-        If (Me.btnEndingEW.Text <> "East") Then EndingLocation.LongitudeDMS.M *= -1 : EndingLocation.LongitudeDMS.S *= -1
+        If (Me.btnEndingEW.Text <> "East") _
+            Then EndingLocation.LongitudeDMS.D *= -1 : EndingLocation.LongitudeDMS.M *= -1 : EndingLocation.LongitudeDMS.S *= -1
         EndingLocation.UpdateFromDMS()
 
         'Display Degrees &  Maidenhead Locator values
@@ -773,14 +755,11 @@ Public Class frmDistanceCalculator
         End If
 
         'Read D-M-S values, assign to Location variable, compute Degrees value
-        If (Me.btnStartingNS.Text = "North") Then
-            StartingLocation.LatitudeDMS.D = CInt(Val(txtStartingLatitude_Deg.Text))
-        Else
-            StartingLocation.LatitudeDMS.D = CInt(-1 * Val(txtStartingLatitude_Deg.Text))
-        End If
+        StartingLocation.LatitudeDMS.D = CInt(Val(txtStartingLatitude_Deg.Text))
         StartingLocation.LatitudeDMS.M = CInt(Val(txtStartingLatitude_Min.Text))
         StartingLocation.LatitudeDMS.S = Val(txtStartingLatitude_Sec.Text)
-        If (Me.btnStartingNS.Text <> "North") Then StartingLocation.LatitudeDMS.M *= -1 : StartingLocation.LatitudeDMS.S *= -1
+        If (Me.btnStartingNS.Text <> "North") _
+            Then StartingLocation.LatitudeDMS.D *= -1 : StartingLocation.LatitudeDMS.M *= -1 : StartingLocation.LatitudeDMS.S *= -1
         StartingLocation.UpdateFromDMS()
 
         'Display Degrees &  Maidenhead Locator values
@@ -806,14 +785,11 @@ Public Class frmDistanceCalculator
         End If
 
         'Read D-M-S values, assign to Location variable, compute Degrees value
-        If (Me.btnStartingNS.Text = "North") Then
-            StartingLocation.LatitudeDMS.D = CInt(Val(txtStartingLatitude_Deg.Text))
-        Else
-            StartingLocation.LatitudeDMS.D = CInt(-1 * Val(txtStartingLatitude_Deg.Text))
-        End If
+        StartingLocation.LatitudeDMS.D = CInt(Val(txtStartingLatitude_Deg.Text))
         StartingLocation.LatitudeDMS.M = CInt(Val(txtStartingLatitude_Min.Text))
         StartingLocation.LatitudeDMS.S = Val(txtStartingLatitude_Sec.Text)
-        If (Me.btnStartingNS.Text <> "North") Then StartingLocation.LatitudeDMS.M *= -1 : StartingLocation.LatitudeDMS.S *= -1
+        If (Me.btnStartingNS.Text <> "North") _
+            Then StartingLocation.LatitudeDMS.D *= -1 : StartingLocation.LatitudeDMS.M *= -1 : StartingLocation.LatitudeDMS.S *= -1
         StartingLocation.UpdateFromDMS()
 
         'Display Degrees &  Maidenhead Locator values
@@ -839,14 +815,11 @@ Public Class frmDistanceCalculator
         End If
 
         'Read D-M-S values, assign to Location variable, compute Degrees value
-        If (Me.btnStartingNS.Text = "North") Then
-            StartingLocation.LatitudeDMS.D = CInt(Val(txtStartingLatitude_Deg.Text))
-        Else
-            StartingLocation.LatitudeDMS.D = CInt(-1 * Val(txtStartingLatitude_Deg.Text))
-        End If
+        StartingLocation.LatitudeDMS.D = CInt(Val(txtStartingLatitude_Deg.Text))
         StartingLocation.LatitudeDMS.M = CInt(Val(txtStartingLatitude_Min.Text))
         StartingLocation.LatitudeDMS.S = Val(txtStartingLatitude_Sec.Text)
-        If (Me.btnStartingNS.Text <> "North") Then StartingLocation.LatitudeDMS.M *= -1 : StartingLocation.LatitudeDMS.S *= -1
+        If (Me.btnStartingNS.Text <> "North") _
+            Then StartingLocation.LatitudeDMS.D *= -1 : StartingLocation.LatitudeDMS.M *= -1 : StartingLocation.LatitudeDMS.S *= -1
         StartingLocation.UpdateFromDMS()
 
         'Display Degrees &  Maidenhead Locator values
@@ -921,14 +894,11 @@ Public Class frmDistanceCalculator
         End If
 
         'Read D-M-S values, assign to Location variable, compute Degrees value
-        If (Me.btnStartingEW.Text = "East") Then
-            StartingLocation.LongitudeDMS.D = CInt(Val(txtStartingLongitude_Deg.Text))
-        Else
-            StartingLocation.LongitudeDMS.D = CInt(-1 * Val(txtStartingLongitude_Deg.Text))
-        End If
+        StartingLocation.LongitudeDMS.D = CInt(Val(txtStartingLongitude_Deg.Text))
         StartingLocation.LongitudeDMS.M = CInt(Val(txtStartingLongitude_Min.Text))
         StartingLocation.LongitudeDMS.S = Val(txtStartingLongitude_Sec.Text)
-        If (Me.btnStartingEW.Text <> "East") Then StartingLocation.LongitudeDMS.M *= -1 : StartingLocation.LongitudeDMS.S *= -1
+        If (Me.btnStartingEW.Text <> "East") _
+            Then StartingLocation.LongitudeDMS.D *= -1 : StartingLocation.LongitudeDMS.M *= -1 : StartingLocation.LongitudeDMS.S *= -1
         StartingLocation.UpdateFromDMS()
 
         'Display Degrees &  Maidenhead Locator values
@@ -954,14 +924,11 @@ Public Class frmDistanceCalculator
         End If
 
         'Read D-M-S values, assign to Location variable, compute Degrees value
-        If (Me.btnStartingEW.Text = "East") Then
-            StartingLocation.LongitudeDMS.D = CInt(Val(txtStartingLongitude_Deg.Text))
-        Else
-            StartingLocation.LongitudeDMS.D = CInt(-1 * Val(txtStartingLongitude_Deg.Text))
-        End If
+        StartingLocation.LongitudeDMS.D = CInt(Val(txtStartingLongitude_Deg.Text))
         StartingLocation.LongitudeDMS.M = CInt(Val(txtStartingLongitude_Min.Text))
         StartingLocation.LongitudeDMS.S = Val(txtStartingLongitude_Sec.Text)
-        If (Me.btnStartingEW.Text <> "East") Then StartingLocation.LongitudeDMS.M *= -1 : StartingLocation.LongitudeDMS.S *= -1
+        If (Me.btnStartingEW.Text <> "East") _
+            Then StartingLocation.LongitudeDMS.D *= -1 : StartingLocation.LongitudeDMS.M *= -1 : StartingLocation.LongitudeDMS.S *= -1
         StartingLocation.UpdateFromDMS()
 
         'Display Degrees &  Maidenhead Locator values
@@ -987,14 +954,11 @@ Public Class frmDistanceCalculator
         End If
 
         'Read D-M-S values, assign to Location variable, compute Degrees value
-        If (Me.btnStartingEW.Text = "East") Then
-            StartingLocation.LongitudeDMS.D = CInt(Val(txtStartingLongitude_Deg.Text))
-        Else
-            StartingLocation.LongitudeDMS.D = CInt(-1 * Val(txtStartingLongitude_Deg.Text))
-        End If
+        StartingLocation.LongitudeDMS.D = CInt(Val(txtStartingLongitude_Deg.Text))
         StartingLocation.LongitudeDMS.M = CInt(Val(txtStartingLongitude_Min.Text))
         StartingLocation.LongitudeDMS.S = Val(txtStartingLongitude_Sec.Text)
-        If (Me.btnStartingEW.Text <> "East") Then StartingLocation.LongitudeDMS.M *= -1 : StartingLocation.LongitudeDMS.S *= -1
+        If (Me.btnStartingEW.Text <> "East") _
+            Then StartingLocation.LongitudeDMS.D *= -1 : StartingLocation.LongitudeDMS.M *= -1 : StartingLocation.LongitudeDMS.S *= -1
         StartingLocation.UpdateFromDMS()
 
         'Display Degrees &  Maidenhead Locator values
