@@ -50,8 +50,9 @@ Module modDistanceCalculator
             Dim dLat As Double = LatRad2 - LatRad1
             Dim dLng As Double = LngRad2 - LngRad1
 
-            ' Great-circle angle in radians by the spherical law of cosines.
-            Dim ArcDist As Double = Acos(Sin(LatRad1) * Sin(LatRad2) + Cos(LatRad1) * Cos(LatRad2) * Cos(LngRad2 - LngRad1))
+            ' Great-circle angle in radians by the spherical law of cosines. Rounding can put the
+            ' cosine just past 1 for one point twice (or -1 for antipodes), where Acos gives NaN.
+            Dim ArcDist As Double = Acos(Max(-1, Min(1, Sin(LatRad1) * Sin(LatRad2) + Cos(LatRad1) * Cos(LatRad2) * Cos(LngRad2 - LngRad1))))
             ' 6371 is the Earth's mean radius in kilometres; miles are derived afterwards, so only
             ' Kilometers needs setting first.
             Path1.Kilometers = 6371 * ArcDist

@@ -124,6 +124,14 @@ Public Class LocationPanelTests
         Assert.Equal("289", f.lblBearing_Short.Text)
         Assert.Equal("21,509.0", f.lblDistance_Long.Text)
         Assert.Equal("109", f.lblBearing_Long.Text)
+        ' One square on both sides, then its antipode: a distance, not NaN
+        Type(f.txtStartingLocator, "JJ55")
+        Type(f.txtEndingLocator, "JJ55")
+        Tick(f)
+        Assert.Equal("0.0", f.lblDistance_Short.Text)
+        Type(f.txtEndingLocator, "AI54")
+        Tick(f)
+        Assert.Equal("12,436.8", f.lblDistance_Short.Text)
         Type(f.txtEndingLocator, "FN3")
         Tick(f)
         For Each Result In {f.lblDistance_Short, f.lblBearing_Short, f.lblDistance_Long, f.lblBearing_Long}
