@@ -82,9 +82,9 @@ Module modDistanceCalculator
 
         With DegToDMS
             .D = Int(DecVal)
-            Dim T1 As Double = 60 * (DecVal - .D)
-            .M = Int(T1)
-            .S = 60 * (T1 - .M)
+            Dim DecMin As Double = 60 * (DecVal - .D)
+            .M = Int(DecMin)
+            .S = 60 * (DecMin - .M)
             ' Floating-point rounding can leave exactly 60 seconds, which would show as an invalid
             ' value.
             If .S = 60 _
@@ -224,9 +224,9 @@ Module modDistanceCalculator
 
         Dim D, M As Integer, S As Double
         D = Int(DecVal)
-        Dim T1 As Double = 60 * (DecVal - D)
-        M = Int(T1)
-        S = 60 * (T1 - M)
+        Dim DecMin As Double = 60 * (DecVal - D)
+        M = Int(DecMin)
+        S = 60 * (DecMin - M)
 
         If Not IsNothing(DMS) Then
             DMS.D = D
