@@ -580,7 +580,7 @@ Public Class frmDistanceCalculator
             txtEndingLongitude_Min.Text = ""
             txtEndingLongitude_Sec.Text = ""
         ElseIf (Val(txtEndingLongitude_Min.Text) > 59) Then
-            txtEndingLongitude_Min.Text = CStr(0)
+            txtEndingLongitude_Min.Text = "0"
         End If
 
         'Read D-M-S values, assign to Location variable, compute Degrees value
@@ -920,7 +920,7 @@ Public Class frmDistanceCalculator
             txtStartingLongitude_Min.Text = ""
             txtStartingLongitude_Sec.Text = ""
         ElseIf (Val(txtStartingLongitude_Min.Text) > 59) Then
-            txtStartingLongitude_Min.Text = CStr(0)
+            txtStartingLongitude_Min.Text = "0"
         End If
 
         'Read D-M-S values, assign to Location variable, compute Degrees value

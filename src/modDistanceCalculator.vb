@@ -47,12 +47,11 @@ Module modDistanceCalculator
             Dim LatRad2 As Double = DegToRad(Location2.LatitudeDegrees)
             Dim LngRad2 As Double = DegToRad(Location2.LongitudeDegrees)
 
-            Dim dLat As Double = LatRad2 - LatRad1
             Dim dLng As Double = LngRad2 - LngRad1
 
             ' Great-circle angle in radians by the spherical law of cosines. Rounding can put the
             ' cosine just past 1 for one point twice (or -1 for antipodes), where Acos gives NaN.
-            Dim ArcDist As Double = Acos(Max(-1, Min(1, Sin(LatRad1) * Sin(LatRad2) + Cos(LatRad1) * Cos(LatRad2) * Cos(LngRad2 - LngRad1))))
+            Dim ArcDist As Double = Acos(Max(-1, Min(1, Sin(LatRad1) * Sin(LatRad2) + Cos(LatRad1) * Cos(LatRad2) * Cos(dLng))))
             ' 6371 is the Earth's mean radius in kilometres; miles are derived afterwards, so only
             ' Kilometers needs setting first.
             Path1.Kilometers = 6371 * ArcDist
@@ -102,16 +101,14 @@ Module modDistanceCalculator
     End Function
 
     Friend Function DMStoDeg(DMS As strucDMS) As Double
-        Dim DegAbs As Integer = Abs(DMS.D)
-        Dim DecVal As Double = DegAbs + Abs(DMS.M) / 60 + Abs(DMS.S) / 3600
+        Dim DecVal As Double = Abs(DMS.D) + Abs(DMS.M) / 60 + Abs(DMS.S) / 3600
         If DMS.D < 0 Or DMS.M < 0 Or DMS.S < 0 _
             Then DecVal = -1 * DecVal
         DMStoDeg = DecVal
     End Function
 
     Friend Function DMStoRad(DMS As strucDMS) As Double
-        Dim dblDeg As Double = DMStoDeg(DMS)
-        DMStoRad = DegToRad(dblDeg)
+        DMStoRad = DegToRad(DMStoDeg(DMS))
     End Function
 
     Friend Function HaveHomeLocation() As Boolean
@@ -202,9 +199,9 @@ Module modDistanceCalculator
                 Dim strE2 As String = LCase(Mid(strLocator, 6, 1))
                 Dim lat2 As Integer = Asc(strE2) - 97
                 ' Half a subsquare is added so the result is the subsquare centre.
-                dblLat += (2.5 * ((lat2) + 0.5) / 60)
+                dblLat += (2.5 * (lat2 + 0.5) / 60)
                 Dim lng2 As Integer = Asc(strE1) - 97
-                dblLng += (5 * ((lng2) + 0.5) / 60)
+                dblLng += (5 * (lng2 + 0.5) / 60)
             End If
 
             ' Removes the offset added when encoding.
