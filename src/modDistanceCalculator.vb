@@ -135,8 +135,6 @@ Module modDistanceCalculator
                 Dim dblT As Double = 90 + dblLat
                 Dim I As Integer = Int(dblT / 10)
                 Fa = Chr(I + 65)
-                If dblLat = 90 _
-                    Then Fa = "R"
                 dblT = dblT - 10 * I
                 Dim J As Integer = Int(dblT / 1)
                 Sa = Chr(J + 48)
