@@ -48,7 +48,7 @@ Partial Class frmDistanceCalculator
         Me.txtStartingLocator = New System.Windows.Forms.TextBox()
         Me.Label10 = New System.Windows.Forms.Label()
         Me.Label9 = New System.Windows.Forms.Label()
-        Me.Panel2 = New System.Windows.Forms.Panel()
+        Me.pnlEndingLocation = New System.Windows.Forms.Panel()
         Me.lblHomeSaved_Ending = New System.Windows.Forms.Label()
         Me.picEndingHome = New System.Windows.Forms.PictureBox()
         Me.txtEndingLongitude = New System.Windows.Forms.TextBox()
@@ -72,7 +72,7 @@ Partial Class frmDistanceCalculator
         Me.Label19 = New System.Windows.Forms.Label()
         Me.txtEndingLongitude_Min = New System.Windows.Forms.TextBox()
         Me.Label20 = New System.Windows.Forms.Label()
-        Me.Panel3 = New System.Windows.Forms.Panel()
+        Me.pnlShortPath = New System.Windows.Forms.Panel()
         Me.lblDistance_Short = New System.Windows.Forms.Label()
         Me.lblBearing_Short = New System.Windows.Forms.Label()
         Me.Label22 = New System.Windows.Forms.Label()
@@ -80,7 +80,7 @@ Partial Class frmDistanceCalculator
         Me.Label26 = New System.Windows.Forms.Label()
         Me.Label27 = New System.Windows.Forms.Label()
         Me.lblUnits_Short = New System.Windows.Forms.Label()
-        Me.Panel4 = New System.Windows.Forms.Panel()
+        Me.pnlLongPath = New System.Windows.Forms.Panel()
         Me.lblDistance_Long = New System.Windows.Forms.Label()
         Me.lblBearing_Long = New System.Windows.Forms.Label()
         Me.Label21 = New System.Windows.Forms.Label()
@@ -100,10 +100,10 @@ Partial Class frmDistanceCalculator
         Me.tsbtnHelp = New System.Windows.Forms.ToolStripButton()
         Me.pnlStartingLocation.SuspendLayout()
         CType(Me.picStartingHome, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.Panel2.SuspendLayout()
+        Me.pnlEndingLocation.SuspendLayout()
         CType(Me.picEndingHome, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.Panel3.SuspendLayout()
-        Me.Panel4.SuspendLayout()
+        Me.pnlShortPath.SuspendLayout()
+        Me.pnlLongPath.SuspendLayout()
         Me.tsMain.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -370,37 +370,37 @@ Partial Class frmDistanceCalculator
         Me.Label9.TabIndex = 14
         Me.Label9.Text = "Starting Location"
         '
-        'Panel2
+        'pnlEndingLocation
         '
-        Me.Panel2.BackColor = System.Drawing.Color.Gainsboro
-        Me.Panel2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel2.Controls.Add(Me.lblHomeSaved_Ending)
-        Me.Panel2.Controls.Add(Me.picEndingHome)
-        Me.Panel2.Controls.Add(Me.txtEndingLongitude)
-        Me.Panel2.Controls.Add(Me.txtEndingLatitude)
-        Me.Panel2.Controls.Add(Me.btnEndingEW)
-        Me.Panel2.Controls.Add(Me.btnEndingNS)
-        Me.Panel2.Controls.Add(Me.txtEndingLocator)
-        Me.Panel2.Controls.Add(Me.Label11)
-        Me.Panel2.Controls.Add(Me.Label12)
-        Me.Panel2.Controls.Add(Me.Label13)
-        Me.Panel2.Controls.Add(Me.txtEndingLatitude_Deg)
-        Me.Panel2.Controls.Add(Me.Label14)
-        Me.Panel2.Controls.Add(Me.txtEndingLatitude_Min)
-        Me.Panel2.Controls.Add(Me.Label15)
-        Me.Panel2.Controls.Add(Me.txtEndingLatitude_Sec)
-        Me.Panel2.Controls.Add(Me.Label16)
-        Me.Panel2.Controls.Add(Me.Label17)
-        Me.Panel2.Controls.Add(Me.txtEndingLongitude_Sec)
-        Me.Panel2.Controls.Add(Me.Label18)
-        Me.Panel2.Controls.Add(Me.txtEndingLongitude_Deg)
-        Me.Panel2.Controls.Add(Me.Label19)
-        Me.Panel2.Controls.Add(Me.txtEndingLongitude_Min)
-        Me.Panel2.Controls.Add(Me.Label20)
-        Me.Panel2.Location = New System.Drawing.Point(8, 164)
-        Me.Panel2.Name = "Panel2"
-        Me.Panel2.Size = New System.Drawing.Size(781, 122)
-        Me.Panel2.TabIndex = 6
+        Me.pnlEndingLocation.BackColor = System.Drawing.Color.Gainsboro
+        Me.pnlEndingLocation.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.pnlEndingLocation.Controls.Add(Me.lblHomeSaved_Ending)
+        Me.pnlEndingLocation.Controls.Add(Me.picEndingHome)
+        Me.pnlEndingLocation.Controls.Add(Me.txtEndingLongitude)
+        Me.pnlEndingLocation.Controls.Add(Me.txtEndingLatitude)
+        Me.pnlEndingLocation.Controls.Add(Me.btnEndingEW)
+        Me.pnlEndingLocation.Controls.Add(Me.btnEndingNS)
+        Me.pnlEndingLocation.Controls.Add(Me.txtEndingLocator)
+        Me.pnlEndingLocation.Controls.Add(Me.Label11)
+        Me.pnlEndingLocation.Controls.Add(Me.Label12)
+        Me.pnlEndingLocation.Controls.Add(Me.Label13)
+        Me.pnlEndingLocation.Controls.Add(Me.txtEndingLatitude_Deg)
+        Me.pnlEndingLocation.Controls.Add(Me.Label14)
+        Me.pnlEndingLocation.Controls.Add(Me.txtEndingLatitude_Min)
+        Me.pnlEndingLocation.Controls.Add(Me.Label15)
+        Me.pnlEndingLocation.Controls.Add(Me.txtEndingLatitude_Sec)
+        Me.pnlEndingLocation.Controls.Add(Me.Label16)
+        Me.pnlEndingLocation.Controls.Add(Me.Label17)
+        Me.pnlEndingLocation.Controls.Add(Me.txtEndingLongitude_Sec)
+        Me.pnlEndingLocation.Controls.Add(Me.Label18)
+        Me.pnlEndingLocation.Controls.Add(Me.txtEndingLongitude_Deg)
+        Me.pnlEndingLocation.Controls.Add(Me.Label19)
+        Me.pnlEndingLocation.Controls.Add(Me.txtEndingLongitude_Min)
+        Me.pnlEndingLocation.Controls.Add(Me.Label20)
+        Me.pnlEndingLocation.Location = New System.Drawing.Point(8, 164)
+        Me.pnlEndingLocation.Name = "pnlEndingLocation"
+        Me.pnlEndingLocation.Size = New System.Drawing.Size(781, 122)
+        Me.pnlEndingLocation.TabIndex = 6
         '
         'lblHomeSaved_Ending
         '
@@ -633,21 +633,21 @@ Partial Class frmDistanceCalculator
         Me.Label20.Text = "sec"
         Me.Label20.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'Panel3
+        'pnlShortPath
         '
-        Me.Panel3.BackColor = System.Drawing.Color.Gainsboro
-        Me.Panel3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel3.Controls.Add(Me.lblDistance_Short)
-        Me.Panel3.Controls.Add(Me.lblBearing_Short)
-        Me.Panel3.Controls.Add(Me.Label22)
-        Me.Panel3.Controls.Add(Me.Label24)
-        Me.Panel3.Controls.Add(Me.Label26)
-        Me.Panel3.Controls.Add(Me.Label27)
-        Me.Panel3.Controls.Add(Me.lblUnits_Short)
-        Me.Panel3.Location = New System.Drawing.Point(8, 292)
-        Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(386, 85)
-        Me.Panel3.TabIndex = 7
+        Me.pnlShortPath.BackColor = System.Drawing.Color.Gainsboro
+        Me.pnlShortPath.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.pnlShortPath.Controls.Add(Me.lblDistance_Short)
+        Me.pnlShortPath.Controls.Add(Me.lblBearing_Short)
+        Me.pnlShortPath.Controls.Add(Me.Label22)
+        Me.pnlShortPath.Controls.Add(Me.Label24)
+        Me.pnlShortPath.Controls.Add(Me.Label26)
+        Me.pnlShortPath.Controls.Add(Me.Label27)
+        Me.pnlShortPath.Controls.Add(Me.lblUnits_Short)
+        Me.pnlShortPath.Location = New System.Drawing.Point(8, 292)
+        Me.pnlShortPath.Name = "pnlShortPath"
+        Me.pnlShortPath.Size = New System.Drawing.Size(386, 85)
+        Me.pnlShortPath.TabIndex = 7
         '
         'lblDistance_Short
         '
@@ -726,21 +726,21 @@ Partial Class frmDistanceCalculator
         Me.lblUnits_Short.Text = "mi"
         Me.lblUnits_Short.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'Panel4
+        'pnlLongPath
         '
-        Me.Panel4.BackColor = System.Drawing.Color.Gainsboro
-        Me.Panel4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel4.Controls.Add(Me.lblDistance_Long)
-        Me.Panel4.Controls.Add(Me.lblBearing_Long)
-        Me.Panel4.Controls.Add(Me.Label21)
-        Me.Panel4.Controls.Add(Me.Label23)
-        Me.Panel4.Controls.Add(Me.Label25)
-        Me.Panel4.Controls.Add(Me.Label28)
-        Me.Panel4.Controls.Add(Me.lblUnits_Long)
-        Me.Panel4.Location = New System.Drawing.Point(403, 292)
-        Me.Panel4.Name = "Panel4"
-        Me.Panel4.Size = New System.Drawing.Size(386, 85)
-        Me.Panel4.TabIndex = 8
+        Me.pnlLongPath.BackColor = System.Drawing.Color.Gainsboro
+        Me.pnlLongPath.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.pnlLongPath.Controls.Add(Me.lblDistance_Long)
+        Me.pnlLongPath.Controls.Add(Me.lblBearing_Long)
+        Me.pnlLongPath.Controls.Add(Me.Label21)
+        Me.pnlLongPath.Controls.Add(Me.Label23)
+        Me.pnlLongPath.Controls.Add(Me.Label25)
+        Me.pnlLongPath.Controls.Add(Me.Label28)
+        Me.pnlLongPath.Controls.Add(Me.lblUnits_Long)
+        Me.pnlLongPath.Location = New System.Drawing.Point(403, 292)
+        Me.pnlLongPath.Name = "pnlLongPath"
+        Me.pnlLongPath.Size = New System.Drawing.Size(386, 85)
+        Me.pnlLongPath.TabIndex = 8
         '
         'lblDistance_Long
         '
@@ -909,9 +909,9 @@ Partial Class frmDistanceCalculator
         Me.ClientSize = New System.Drawing.Size(798, 386)
         Me.ControlBox = False
         Me.Controls.Add(Me.tsMain)
-        Me.Controls.Add(Me.Panel4)
-        Me.Controls.Add(Me.Panel3)
-        Me.Controls.Add(Me.Panel2)
+        Me.Controls.Add(Me.pnlLongPath)
+        Me.Controls.Add(Me.pnlShortPath)
+        Me.Controls.Add(Me.pnlEndingLocation)
         Me.Controls.Add(Me.pnlStartingLocation)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
         Me.MaximizeBox = False
@@ -921,13 +921,13 @@ Partial Class frmDistanceCalculator
         Me.pnlStartingLocation.ResumeLayout(False)
         Me.pnlStartingLocation.PerformLayout()
         CType(Me.picStartingHome, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.Panel2.ResumeLayout(False)
-        Me.Panel2.PerformLayout()
+        Me.pnlEndingLocation.ResumeLayout(False)
+        Me.pnlEndingLocation.PerformLayout()
         CType(Me.picEndingHome, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.Panel3.ResumeLayout(False)
-        Me.Panel3.PerformLayout()
-        Me.Panel4.ResumeLayout(False)
-        Me.Panel4.PerformLayout()
+        Me.pnlShortPath.ResumeLayout(False)
+        Me.pnlShortPath.PerformLayout()
+        Me.pnlLongPath.ResumeLayout(False)
+        Me.pnlLongPath.PerformLayout()
         Me.tsMain.ResumeLayout(False)
         Me.tsMain.PerformLayout()
         Me.ResumeLayout(False)
@@ -954,7 +954,7 @@ Partial Class frmDistanceCalculator
     Friend WithEvents txtStartingLocator As TextBox
     Friend WithEvents Label10 As Label
     Friend WithEvents Label9 As Label
-    Friend WithEvents Panel2 As Panel
+    Friend WithEvents pnlEndingLocation As Panel
     Friend WithEvents btnEndingEW As Button
     Friend WithEvents btnEndingNS As Button
     Friend WithEvents txtEndingLocator As TextBox
@@ -974,7 +974,7 @@ Partial Class frmDistanceCalculator
     Friend WithEvents Label19 As Label
     Friend WithEvents txtEndingLongitude_Min As TextBox
     Friend WithEvents Label20 As Label
-    Friend WithEvents Panel3 As Panel
+    Friend WithEvents pnlShortPath As Panel
     Friend WithEvents lblDistance_Short As Label
     Friend WithEvents lblBearing_Short As Label
     Friend WithEvents Label22 As Label
@@ -982,7 +982,7 @@ Partial Class frmDistanceCalculator
     Friend WithEvents Label26 As Label
     Friend WithEvents Label27 As Label
     Friend WithEvents lblUnits_Short As Label
-    Friend WithEvents Panel4 As Panel
+    Friend WithEvents pnlLongPath As Panel
     Friend WithEvents lblDistance_Long As Label
     Friend WithEvents lblBearing_Long As Label
     Friend WithEvents Label21 As Label
